@@ -1,0 +1,50 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents LabelAusrichtung As System.Windows.Forms.Label
+    Friend WithEvents NeuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LinkLabelMusterladen As System.Windows.Forms.LinkLabel
+    Friend WithEvents SupportanfrageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckBoxGedreht As System.Windows.Forms.CheckBox
+    Friend WithEvents Panelrechts As System.Windows.Forms.Panel
+    Friend WithEvents Panelmitte As System.Windows.Forms.Panel
+    Friend WithEvents PanelLinks As System.Windows.Forms.Panel
+    Friend WithEvents ButtonMusterLöschen As System.Windows.Forms.Button
+    Friend WithEvents ButtonMusterFarbe As System.Windows.Forms.Button
+    Friend WithEvents ButtonMusterVor As System.Windows.Forms.Button
+    Friend WithEvents ButtonDesignStart As System.Windows.Forms.Button
+    Friend WithEvents ButtonMusterBildStart As System.Windows.Forms.Button
+    Friend WithEvents ButtonMusterZurücksetzen As System.Windows.Forms.Button
+    Friend WithEvents LabelHelligkeit As System.Windows.Forms.Label
+    Friend WithEvents TrackBarHelligkeit As System.Windows.Forms.TrackBar
+    Friend WithEvents LabelFarbverschiebung As System.Windows.Forms.Label
+    Friend WithEvents TrackBarFarbverschiebung As System.Windows.Forms.TrackBar
+    Friend WithEvents LabelTransparenz As System.Windows.Forms.Label
+    Friend WithEvents TrackBarTransparenz As System.Windows.Forms.TrackBar
+    Friend WithEvents ButtonLaden As System.Windows.Forms.Button
+    Friend WithEvents ButtonSpeichernBrief As System.Windows.Forms.Button
+    Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Friend WithEvents PanelTitelEinstellungen As System.Windows.Forms.Panel
+    Friend WithEvents PanelTitelAbsender As System.Windows.Forms.Panel
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButtonKartengröße As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButtonSchriftGross As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonSchriftKlein As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonHintergrund As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButtonBild As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ButtonFontGroß As System.Windows.Forms.Button
+    Friend WithEvents ButtonFontKlein As System.Windows.Forms.Button
+    Friend WithEvents BestellenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FreischaltenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonSchriftGroßRegister As System.Windows.Forms.Button
+    Friend WithEvents ButtonSchriftKleinRegister As System.Windows.Forms.Button
+    Friend WithEvents ButtonFontFrei3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonFontFrei2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonFontFrei1 As System.Windows.Forms.Button
+    Friend WithEvents TextBoxFreierText3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxFreierText2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxFreierText1 As System.Windows.Forms.TextBox
+End Class
