@@ -305,7 +305,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub FormMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FormMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Try
             ' Until BmpText exists the bitmaps have not been built, so a resize then only repaints
             ' the panels. Any error during the rebuild is ignored.

@@ -47,11 +47,12 @@ Module ModuleInit
             End If
 
             ' The folder holding SF_Muster0001.jpg is used, otherwise the folder next to the
-            ' program. Both paths end in a backslash because file names are appended directly.
+            ' program. Both paths end in the directory separator because file names are appended
+            ' directly.
             If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\SYDENOR\Muster2\SF_Muster0001.jpg") Then
-                prg.PfadMuster = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\SYDENOR\Muster2\"
+                prg.PfadMuster = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "SYDENOR", "Muster2") & Path.DirectorySeparatorChar
             Else
-                prg.PfadMuster = My.Application.Info.DirectoryPath & "\Muster\"
+                prg.PfadMuster = Path.Combine(My.Application.Info.DirectoryPath, "Muster") & Path.DirectorySeparatorChar
             End If
 
             Dim Muster = prg.PfadMuster & "SF_MusterKlein"
