@@ -16,9 +16,15 @@ Public Class FormBestellen
     Private Sub ButtonFreischalten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFreischalten.Click
         Dim ReNr As String = TextBoxRechnungsnummer.Text.Trim
         Dim Key As String = TextBoxFreischaltcode.Text.Trim
+        Dim gültig As Boolean = False
+        Try
+            gültig = prg.Lizenz(ReNr, Key, "")
+        Catch ex As Exception
+            ' Lizenz throws where the invoice number gives a key size TripleDES refuses: no pass.
+        End Try
         If ReNr = "" Or Key = "" Then
             LabelMeldung.Text = "Bitte geben Sie Rechnungsnummer und Freischaltcode ein."
-        ElseIf prg.Lizenz(ReNr, Key, "") Then
+        ElseIf gültig Then
             setting.Rechnungsnummer = ReNr
             setting.Freischaltcode = Key
             setting.save()

@@ -32,7 +32,7 @@ Partial Public Class FormMain
     End Sub
 
 
-    Private Sub ButtonHintergrund_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonHintergrund_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonHintergrund.Click
         FormHintergrund.auswahl = "Hintergrund"
         FormHintergrund.ShowDialog()
         ' The bitmaps are rebuilt before the label is recomposed, because the new background must
@@ -41,16 +41,18 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonSchriftartKlein_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSchriftartKlein_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSchriftKlein.Click, ButtonSchriftKleinRegister.Click
         ' prg.Label selects the spine-label settings. Otherwise the separate tab (Register)
         ' settings are read and written.
         If prg.Label Then
+            fontDialogEinstellung = "FontKlein"
             FontDialog1.Font = My.Settings.FontKlein
             If FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 My.Settings.FontKlein = FontDialog1.Font
                 prg.createVisitenkarte()
             End If
         Else
+            fontDialogEinstellung = "FontRegisterKlein"
             FontDialog1.Font = My.Settings.FontRegisterKlein
             If FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 My.Settings.FontRegisterKlein = FontDialog1.Font
@@ -235,7 +237,11 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
+        ' Mono raises ValueChanged already while InitializeComponent sets Minimum, before init.
+        If IsNothing(prg) Then Exit Sub
+        ' The boxes show the chosen variant, so that edits land in its settings.
+        setLabelText(NumericUpDown1.Value)
 
         PanelMusterBild.Invalidate()
         prg.createVisitenkarte()
@@ -306,7 +312,7 @@ Partial Public Class FormMain
         TimerMuster.Stop()
     End Sub
 
-    Private Sub ButtonBild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonBild_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonBild.Click
         FormBild.ShowDialog()
         ' The bitmaps are rebuilt from the chosen image before the cut panel is repainted and the
         ' label is recomposed.
@@ -315,7 +321,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonBestellen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBestellen.Click
+    Private Sub ButtonBestellen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBestellen.Click, BestellenToolStripMenuItem.Click, FreischaltenToolStripMenuItem.Click
         FormBestellen.ShowDialog()
     End Sub
 

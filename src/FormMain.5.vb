@@ -406,7 +406,7 @@ Partial Public Class FormMain
         FormGröße.ShowDialog()
     End Sub
 
-    Private Sub ToolStripButtonSchriftGross_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSchriftGross.Click
+    Private Sub ToolStripButtonSchriftGross_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSchriftGross.Click, ButtonFontGroß.Click, ButtonSchriftGroßRegister.Click
         ' In label mode, FormSchrift is filled with the current settings. They are copied back
         ' only on OK, so Cancel leaves them unchanged.
         If prg.Label = True Then
@@ -438,6 +438,7 @@ Partial Public Class FormMain
         Else
             ' On the register sheet this button edits only the register title font. That font is
             ' baked into the bitmaps, so they are rebuilt before the preview.
+            fontDialogEinstellung = "FontRegisterTitel"
             FontDialog1.Font = My.Settings.FontRegisterTitel
             If FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 My.Settings.FontRegisterTitel = FontDialog1.Font
@@ -448,5 +449,188 @@ Partial Public Class FormMain
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' The description and free-text font buttons fill FormSchrift from their own settings, named
+    ''' FontKlein and FontFrei1 to FontFrei3 plus the same suffixes as the title font's. They are
+    ''' copied back only on OK; the free texts keep their positions.
+    ''' </summary>
+    Private Sub ButtonFontKlein_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFontKlein.Click, ButtonFontFrei1.Click, ButtonFontFrei2.Click, ButtonFontFrei3.Click
+        Dim nr As Integer = Array.IndexOf(New Object() {ButtonFontKlein, ButtonFontFrei1, ButtonFontFrei2, ButtonFontFrei3}, sender)
+        Dim name As String = New String() {"FontKlein", "FontFrei1", "FontFrei2", "FontFrei3"}(nr)
+        FormSchrift.FontWelcher = nr + 2
+        FormSchrift.fnt = My.Settings(name)
+        FormSchrift.CheckBoxSchatten.Checked = My.Settings(name & "Schatten")
+        FormSchrift.CheckBoxFarbverlauf.Checked = My.Settings(name & "Farbverlauf")
+        FormSchrift.PictureBoxFarbe.BackColor = My.Settings(name & "Farbe")
+        FormSchrift.PictureBoxFarbverlauf.BackColor = My.Settings(name & "FarbverlaufFarbe")
+        FormSchrift.PictureBoxSchatten.BackColor = My.Settings(name & "SchattenFarbe")
+        FormSchrift.ComboBoxFarbverlauf.SelectedIndex = My.Settings(name & "FarbverlaufRichtung")
+        FormSchrift.ComboBoxSchatten.SelectedIndex = My.Settings(name & "SchattenRichtung")
+        FormSchrift.NumericUpDownSchatten.Value = My.Settings(name & "SchattenStärke")
+        If FormSchrift.ShowDialog = Windows.Forms.DialogResult.OK Then
+            My.Settings(name) = FormSchrift.fnt
+            My.Settings(name & "Schatten") = FormSchrift.CheckBoxSchatten.Checked
+            My.Settings(name & "Farbverlauf") = FormSchrift.CheckBoxFarbverlauf.Checked
+            My.Settings(name & "Farbe") = FormSchrift.PictureBoxFarbe.BackColor
+            My.Settings(name & "FarbverlaufFarbe") = FormSchrift.PictureBoxFarbverlauf.BackColor
+            My.Settings(name & "SchattenFarbe") = FormSchrift.PictureBoxSchatten.BackColor
+            My.Settings(name & "FarbverlaufRichtung") = FormSchrift.ComboBoxFarbverlauf.SelectedIndex
+            My.Settings(name & "SchattenRichtung") = FormSchrift.ComboBoxSchatten.SelectedIndex
+            My.Settings(name & "SchattenStärke") = CSng(FormSchrift.NumericUpDownSchatten.Value)
+            prg.createVisitenkarte()
+        End If
+    End Sub
+
+    Private Sub FontDialog1_Apply(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontDialog1.Apply
+        My.Settings(fontDialogEinstellung) = FontDialog1.Font
+        prg.createBitmaps()
+        prg.createVisitenkarte()
+    End Sub
+
+    ''' <summary>
+    ''' Free texts 1 to 3 of the chosen label variant: FreierText1, then b, c and d for variants 2
+    ''' to 4. As with the title, only typing while the box has the focus is stored.
+    ''' </summary>
+    Private Sub TextBoxFreierText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxFreierText1.TextChanged, TextBoxFreierText2.TextChanged, TextBoxFreierText3.TextChanged
+        Dim box As TextBox = sender
+        If box.Focused Then
+            Dim name As String = "FreierText" & box.Name.Substring(box.Name.Length - 1)
+            Select Case NumericUpDown1.Value
+                Case 1
+                    My.Settings(name) = box.Text
+                Case 2
+                    My.Settings(name & "b") = box.Text
+                Case 3
+                    My.Settings(name & "c") = box.Text
+                Case 4
+                    My.Settings(name & "d") = box.Text
+            End Select
+            TimerRefresh.Stop()
+            TimerRefresh.Start()
+        End If
+    End Sub
+
+    Private Sub TextBoxFreierText1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxFreierText1.LostFocus
+        prg.createVisitenkarte()
+    End Sub
+
+    ''' <summary>
+    ''' A press on a free text starts moving it: verschieben 4 to 6 makes paintLabel draw that text
+    ''' into prg.bmpverschieben, which PictureBox1_Paint draws shifted by x_diff / y_diff. The
+    ''' texts' rectangles are in millimetres of the label, whose origin on the preview is
+    ''' prg.diffX / prg.diffY and whose scale is prg.mmX and prg.mmY times prg.Zoom.
+    ''' </summary>
+    Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        Dim punkt As New PointF((e.X - prg.diffX) / (prg.mmX * prg.Zoom), (e.Y - prg.diffY) / (prg.mmY * prg.Zoom))
+        If prg.recTextFrei1.Contains(punkt) Then
+            prg.verschieben = 4
+        ElseIf prg.recTextFrei2.Contains(punkt) Then
+            prg.verschieben = 5
+        ElseIf prg.recTextFrei3.Contains(punkt) Then
+            prg.verschieben = 6
+        Else
+            Exit Sub
+        End If
+        x_merken = e.X
+        y_merken = e.Y
+        x_diff = 0
+        y_diff = 0
+        prg.createVisitenkarte()
+    End Sub
+
+    Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
+        If prg.verschieben >= 4 Then
+            x_diff = e.X - x_merken
+            y_diff = e.Y - y_merken
+            PictureBox1.Invalidate()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Releasing stores the moved text's new position in millimetres and ends the move.
+    ''' </summary>
+    Private Sub PictureBox1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp
+        If prg.verschieben >= 4 Then
+            Dim name As String = "FontFrei" & (prg.verschieben - 3)
+            My.Settings(name & "PositionX") += (e.X - x_merken) / (prg.mmX * prg.Zoom)
+            My.Settings(name & "PositionY") += (e.Y - y_merken) / (prg.mmY * prg.Zoom)
+            prg.verschieben = 0
+            x_diff = 0
+            y_diff = 0
+            prg.createVisitenkarte()
+        End If
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+        PictureBox1.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' The pattern strips show as many thumbnails as fit between the step buttons, a page at a
+    ''' time, so that the chosen one stays in view; it is framed in orange.
+    ''' </summary>
+    Private Sub zeichneMusterleiste(ByVal g As Graphics, ByVal bilder() As Bitmap, ByVal gewählt As Integer, ByVal links As Integer, ByVal rechts As Integer, ByVal oben As Integer)
+        anzahlmusterbuttons = (rechts - links) \ 100
+        Dim erster As Integer = (gewählt \ anzahlmusterbuttons) * anzahlmusterbuttons
+        For i As Integer = erster To Math.Min(bilder.GetUpperBound(0), erster + anzahlmusterbuttons - 1)
+            g.DrawImage(bilder(i), links + (i - erster) * 100, oben, 94, 77)
+            If i = gewählt Then g.DrawRectangle(New Pen(Color.Orange, 3), links + (i - erster) * 100 - 2, oben - 2, 97, 80)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The thumbnail under a click, or -1 beside every thumbnail.
+    ''' </summary>
+    Private Function musterleisteIndex(ByVal e As MouseEventArgs, ByVal bilder() As Bitmap, ByVal gewählt As Integer, ByVal links As Integer, ByVal oben As Integer) As Integer
+        If e.X < links Or e.Y < oben Or e.Y > oben + 77 Or (e.X - links) Mod 100 > 94 Then Return -1
+        If (e.X - links) \ 100 >= anzahlmusterbuttons Then Return -1
+        Dim i As Integer = (gewählt \ anzahlmusterbuttons) * anzahlmusterbuttons + (e.X - links) \ 100
+        If i > bilder.GetUpperBound(0) Then Return -1
+        Return i
+    End Function
+
+    Private Sub PanelMusterBild_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelMusterBild.Paint
+        zeichneMusterleiste(e.Graphics, prg.Muster, My.Settings.MusterBild, ButtonMusterZurück.Right + 6, ButtonMusterVor.Left - 6, ButtonMusterZurück.Top)
+    End Sub
+
+    Private Sub PanelMusterBild_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelMusterBild.MouseDown
+        Dim i As Integer = musterleisteIndex(e, prg.Muster, My.Settings.MusterBild, ButtonMusterZurück.Right + 6, ButtonMusterZurück.Top)
+        If i >= 0 Then
+            My.Settings.MusterBild = i
+            PanelMusterBild.Invalidate()
+            prg.createVisitenkarte()
+        End If
+    End Sub
+
+    Private Sub PanelMusterSchnitt_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelMusterSchnitt.Paint
+        zeichneMusterleiste(e.Graphics, prg.Schnitt, My.Settings.MusterSchnitt, ButtonSchnittZurück.Right + 6, ButtonSchnittVor.Left - 6, ButtonSchnittZurück.Top)
+    End Sub
+
+    Private Sub PanelMusterSchnitt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelMusterSchnitt.MouseDown
+        Dim i As Integer = musterleisteIndex(e, prg.Schnitt, My.Settings.MusterSchnitt, ButtonSchnittZurück.Right + 6, ButtonSchnittZurück.Top)
+        If i >= 0 Then
+            My.Settings.MusterSchnitt = i
+            PanelMusterSchnitt.Invalidate()
+            prg.createVisitenkarte()
+        End If
+    End Sub
+
+    Private Sub ButtonDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDrucken.Click, DruckenToolStripMenuItem.Click
+        FormDrucken.ShowDialog()
+    End Sub
+
+    Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
+        ' Closing the main form ends the program; the settings are saved on exit.
+        Close()
+    End Sub
+
+    Private Sub ButtonLernvideo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLernvideo.Click, LernvideoAnsehenToolStripMenuItem.Click
+        Try
+            System.Diagnostics.Process.Start("www.vendor-homepage.example/lernvideo")
+        Catch ex As Exception
+
+        End Try
+    End Sub
 
 End Class

@@ -1222,6 +1222,7 @@ Partial Class FormMain
         Me.FontDialog1.Color = System.Drawing.SystemColors.ControlText
         Me.FontDialog1.Font = New System.Drawing.Font("Microsoft Sans Serif", 18.0!)
         Me.FontDialog1.FontMustExist = True
+        Me.FontDialog1.ShowApply = True
         '
         'TimerMuster
         '

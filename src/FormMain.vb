@@ -15,6 +15,10 @@ Partial Public Class FormMain
 	''' FileName holds Nothing until it is assigned, so any read before then must allow for Nothing.
 	''' </summary>
 	Private FileName As String
+	''' <summary>
+	''' The font setting that the open FontDialog1 edits, for its Apply button.
+	''' </summary>
+	Private fontDialogEinstellung As String
 
     Private components As System.ComponentModel.IContainer
 
