@@ -89,6 +89,10 @@ Public Class FormDrucken
         erg = Me.PrintDialog1.ShowDialog()
         If erg = Windows.Forms.DialogResult.OK Then
             druckanzahl = 0
+            ' Mono's print preview leaves its preview controller on the document; printing needs
+            ' the standard one back.
+            Me.PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
+            Me.PrintDocument2.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
             If prg.Label Then
                 Me.PrintDocument1.PrinterSettings = Me.PrintDialog1.PrinterSettings
                 Me.PrintDocument1.Print()

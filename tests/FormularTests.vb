@@ -59,6 +59,22 @@ Public Class FormularTests
     End Sub
 
     <Test>
+    Public Sub MusterartEinfarbigFärbtDasMuster()
+        My.Settings.MusterSchnitt = 0
+        BeiDialog(Of FormHintergrund)(Sub() FormMain.ButtonMusterFarbe.PerformClick(),
+                                      Sub(f)
+                                          Assert.That(f.Text, [Is].EqualTo("Muster"))
+                                          f.RadioButton1.Checked = True
+                                          f.PictureBoxFarbe.BackColor = Color.Blue
+                                          f.ButtonOk.PerformClick()
+                                      End Sub)
+        Assert.That(My.Settings.Musterart, [Is].EqualTo(1))
+        Assert.That(prg.BmpText.GetPixel(prg.BmpText.Width \ 2, 3).ToArgb, [Is].EqualTo(Color.Blue.ToArgb))
+        FormMain.ButtonMusterBildStart.PerformClick()
+        Assert.That(My.Settings.Musterart, [Is].EqualTo(0))
+    End Sub
+
+    <Test>
     Public Sub BestellenWeistFalscheUndLeereEingabenAb()
         BeiDialog(Of FormBestellen)(Sub() FormMain.ButtonBestellen.PerformClick(),
                                     Sub(f)

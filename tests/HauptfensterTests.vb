@@ -7,12 +7,6 @@ Imports System.IO
 Public Class HauptfensterTests
     Inherits Programm
 
-    <SetUp>
-    Public Sub LabelSeite()
-        FormMain.TabControl1.SelectedIndex = 0
-        FormMain.NumericUpDown1.Value = 1
-    End Sub
-
     <Test>
     Public Sub VarianteWechselnZeigtUndBearbeitetSie()
         My.Settings.Titel = "Eins"

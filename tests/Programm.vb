@@ -18,24 +18,50 @@ Public MustInherit Class Programm
     End Sub
 
     ''' <summary>
+    ''' Every test starts on the label tab with label variant 1.
+    ''' </summary>
+    <SetUp>
+    Public Sub LabelSeite()
+        FormMain.TabControl1.SelectedIndex = 0
+        FormMain.NumericUpDown1.Value = 1
+    End Sub
+
+    ''' <summary>
     ''' Runs aktion, which opens a modal dialog; antwort gets the first visible form other than
     ''' FormMain that passes passt and must close it. Fails when no such form opened.
     ''' </summary>
     Protected Sub BeiDialog(ByVal aktion As Action, ByVal passt As Func(Of Form, Boolean), ByVal antwort As Action(Of Form))
         Dim gesehen As Boolean = False
+        Dim fehler As Exception = Nothing
         Dim uhr As New Timer With {.Interval = 100}
+        Dim ticks As Integer = 0
         AddHandler uhr.Tick, Sub()
-                                 Dim dialog As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot FormMain AndAlso f.Visible AndAlso passt(f))
+                                 Dim offen As Form() = Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot FormMain AndAlso f.Visible).ToArray()
+                                 Dim dialog As Form = offen.FirstOrDefault(passt)
+                                 ticks += 1
+                                 If dialog Is Nothing AndAlso ticks = 100 AndAlso offen.Length > 0 Then
+                                     ' Another dialog opened: close it, so that the test fails instead of hanging.
+                                     uhr.Stop()
+                                     fehler = New Exception("Statt des erwarteten Dialogs: " & offen.Last().Text)
+                                     offen.Last().Close()
+                                 End If
                                  If dialog IsNot Nothing Then
                                      uhr.Stop()
                                      gesehen = True
-                                     antwort(dialog)
+                                     Try
+                                         antwort(dialog)
+                                     Catch ex As Exception
+                                         ' A failed answer closes the dialog, so that the test fails instead of hanging.
+                                         fehler = ex
+                                         dialog.Close()
+                                     End Try
                                  End If
                              End Sub
         uhr.Start()
         aktion()
         uhr.Stop()
         uhr.Dispose()
+        If fehler IsNot Nothing Then Throw New Exception("Antwort auf den Dialog: " & fehler.Message, fehler)
         Assert.That(gesehen, [Is].True, "Der Dialog wurde nicht geöffnet")
     End Sub
 

@@ -32,7 +32,9 @@ Module Webserver
             Using client
                 Dim stream As NetworkStream = client.GetStream()
                 Dim reader As New StreamReader(stream, Encoding.ASCII)
-                Dim teile As String() = reader.ReadLine().Split(" "c)
+                Dim anfrage As String = reader.ReadLine()
+                If anfrage Is Nothing Then Return
+                Dim teile As String() = anfrage.Split(" "c)
                 Dim host As String = ""
                 Dim zeile As String = reader.ReadLine()
                 Do While zeile <> ""

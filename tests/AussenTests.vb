@@ -1,0 +1,132 @@
+Imports System.IO
+
+''' <summary>
+''' What reaches outside the program: the vendor's update and pattern server (stubs/Webserver,
+''' through http_proxy), the print preview and the printer (CUPS-PDF).
+''' </summary>
+<TestFixture>
+Public Class AussenTests
+    Inherits Programm
+
+    Private server As Process
+
+    <OneTimeSetUp>
+    Public Sub ServerStarten()
+        Dim stubs As String = Path.GetFullPath(Path.Combine(My.Application.Info.DirectoryPath, "..", "..", "..", "..", "stubs", "Webserver"))
+        server = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(stubs, "bin", "Debug", "net48", "Webserver.exe") & """ 8089 """ & Path.Combine(stubs, "www") & """") With {.UseShellExecute = False})
+        For i As Integer = 1 To 50
+            Try
+                Using verbindung As New Net.Sockets.TcpClient("127.0.0.1", 8089)
+                End Using
+                Exit For
+            Catch ex As Exception
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub ServerStoppen()
+        If Not server.HasExited Then server.Kill()
+    End Sub
+
+    <Test>
+    Public Sub UpdateSucheFindetDieNeuereVersion()
+        BeiDialog(Of FormUpdate)(Sub() FormMain.NachUpdatesSuchenToolStripMenuItem.PerformClick(),
+                                 Sub(f)
+                                     Assert.That(f.LabelVersion.Text, Does.Contain("4.5"))
+                                     Assert.That(f.TextBoxNews.Text, [Is].EqualTo("Version 4.5: Registerblätter mit eigenen Farben."))
+                                     Assert.That(f.LabelPreis.Text, Does.Contain("19,90 EUR"))
+                                     Assert.That(f.ButtonDownload.Enabled, [Is].True)
+                                     f.ButtonSchließen.PerformClick()
+                                 End Sub)
+        Assert.That(prg.VersionAktuell, [Is].EqualTo("4.2"))
+        Assert.That(My.Settings.UpdateVorhanden, [Is].EqualTo("4.5"))
+        Assert.That(My.Settings.UpdatePfad, [Is].EqualTo("http://www.vendor.example/download/Ordnerlabel45.exe"))
+        Assert.That(FormMain.ButtonUpdate.Visible, [Is].True)
+    End Sub
+
+    <Test>
+    Public Sub UpdateSucheOhneServerFälltZurück()
+        server.Kill()
+        server.WaitForExit()
+        Try
+            Assert.That(prg.GetUpdate(), [Is].False)
+            ' Without the server the menu opens no dialog; the update page fails quietly here.
+            FormMain.NachUpdatesSuchenToolStripMenuItem.PerformClick()
+        Finally
+            ServerStarten()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub MusterHerunterladen()
+        Dim link As LinkLabel = FormMain.LinkLabelMusterladen
+        Try
+            GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(link, New Object() {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+            Assert.That(File.Exists(prg.PfadMuster & "SF_Muster0005.jpg"), [Is].True)
+            Assert.That(File.Exists(prg.PfadMuster & "SF_MusterKlein0006.jpg"), [Is].True)
+            Assert.That(prg.Muster.GetUpperBound(0), [Is].EqualTo(6))
+            Assert.That(My.Settings.MusterBild, [Is].EqualTo(6))
+            Assert.That(link.Visible, [Is].False)
+        Finally
+            For Each n As String In {"SF_Muster0005.jpg", "SF_MusterKlein0005.jpg", "SF_Muster0006.jpg", "SF_MusterKlein0006.jpg"}
+                File.Delete(prg.PfadMuster & n)
+            Next
+            ReDim Preserve prg.Muster(4)
+            My.Settings.MusterBild = 0
+            link.Visible = True
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub VorschauZeichnetDieSeite()
+        Dim seiten As Integer = 0
+        Dim zählen As Printing.PrintPageEventHandler = Sub() seiten += 1
+        AddHandler FormDrucken.PrintDocument1.PrintPage, zählen
+        Try
+            BeiDialog(Sub() FormMain.ButtonVorschau.PerformClick(), Function(f) TypeOf f Is PrintPreviewDialog,
+                      Sub(f)
+                          Warten(1500)
+                          f.Close()
+                      End Sub)
+        Finally
+            RemoveHandler FormDrucken.PrintDocument1.PrintPage, zählen
+        End Try
+        Assert.That(seiten, [Is].GreaterThan(0))
+    End Sub
+
+    <Test>
+    Public Sub ZweiLabelsUndDasRegisterblattDrucken()
+        Dim ordner As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
+        Assert.That(Drucken(ordner, 2), [Is].EqualTo(1))
+        FormMain.TabControl1.SelectedIndex = 1
+        Assert.That(Drucken(ordner, 1), [Is].EqualTo(13))
+    End Sub
+
+    ''' <summary>
+    ''' Prints labels 1 to bis through FormDrucken and the print dialog; gives the pages of the PDF
+    ''' that the printer wrote.
+    ''' </summary>
+    Private Function Drucken(ByVal ordner As String, ByVal bis As Integer) As Integer
+        Dim vorher As String() = If(Directory.Exists(ordner), Directory.GetFiles(ordner, "*.pdf"), New String() {})
+        BeiDialog(Of FormDrucken)(Sub() FormMain.ButtonDrucken.PerformClick(),
+                                  Sub(f)
+                                      f.NumericUpDownBis.Value = bis
+                                      BeiDialog(Sub() f.ButtonDrucken.PerformClick(), "Print", Sub(d) Knopf(d, "OK"))
+                                      f.ButtonAbbruch.PerformClick()
+                                  End Sub)
+        Dim neu As String = Nothing
+        For i As Integer = 1 To 300
+            If Directory.Exists(ordner) Then neu = Directory.GetFiles(ordner, "*.pdf").Except(vorher).FirstOrDefault()
+            If neu IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.That(neu, [Is].Not.Null, "Der Drucker hat kein PDF geschrieben")
+        Threading.Thread.Sleep(1000)
+        Dim info As Process = Process.Start(New ProcessStartInfo("pdfinfo", """" & neu & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim ausgabe As String = info.StandardOutput.ReadToEnd()
+        info.WaitForExit()
+        Return CInt(ausgabe.Split({vbLf}, StringSplitOptions.None).First(Function(z) z.StartsWith("Pages:")).Substring(6).Trim())
+    End Function
+End Class
