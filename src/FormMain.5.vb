@@ -571,6 +571,9 @@ Partial Public Class FormMain
     ''' time, so that the chosen one stays in view; it is framed in orange.
     ''' </summary>
     Private Sub zeichneMusterleiste(ByVal g As Graphics, ByVal bilder() As Bitmap, ByVal gewählt As Integer, ByVal links As Integer, ByVal rechts As Integer, ByVal oben As Integer)
+        ' Mono paints the strips already while init hides the download link, before it has
+        ' filled prg.Muster(0) and built prg.Schnitt.
+        If IsNothing(bilder) OrElse IsNothing(bilder(0)) Then Exit Sub
         anzahlmusterbuttons = (rechts - links) \ 100
         Dim erster As Integer = (gewählt \ anzahlmusterbuttons) * anzahlmusterbuttons
         For i As Integer = erster To Math.Min(bilder.GetUpperBound(0), erster + anzahlmusterbuttons - 1)
