@@ -865,7 +865,8 @@ Partial Class FormMain
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.BackColor = System.Drawing.Color.Transparent
+        'Mono zeichnet eine transparente ToolStrip schwarz, die Texte waeren unsichtbar.
+        Me.ToolStrip1.BackColor = System.Drawing.Color.WhiteSmoke
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(24, 24)
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonKartengröße, Me.ToolStripSeparator6, Me.ToolStripButtonSchriftGross, Me.ToolStripButtonSchriftKlein, Me.ToolStripButtonHintergrund, Me.ToolStripButtonBild})
