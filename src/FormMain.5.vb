@@ -130,8 +130,8 @@ Partial Public Class FormMain
         My.Settings.Font = New Font("Arial", 14)
         My.Settings.FontKlein = New Font("Times New Roman", 10)
         My.Settings.FontFrei1 = New Font("Times New Roman", 8)
-        My.Settings.FontFrei1 = New Font("Times New Roman", 8)
-        My.Settings.FontFrei1 = New Font("Times New Roman", 8)
+        My.Settings.FontFrei2 = New Font("Times New Roman", 8)
+        My.Settings.FontFrei3 = New Font("Times New Roman", 8)
 
         My.Settings.Beschreibung = ""
         My.Settings.Titel = ""

@@ -117,6 +117,20 @@ Public Class HauptfensterTests
         Assert.That(My.Settings.FontRegisterKlein.Size, [Is].EqualTo(9.0F))
     End Sub
 
+    <Test>
+    Public Sub ÜbernehmenImSchriftdialogWendetDieSchriftAn()
+        FormMain.TabControl1.SelectedIndex = 1
+        BeiDialog(Sub() FormMain.ButtonSchriftKleinRegister.PerformClick(), "Font",
+                  Sub(f)
+                      Dim größen As ListBox = Steuerelemente(f).OfType(Of ListBox).First(Function(l) IsNumeric(l.Text))
+                      größen.SelectedIndex = größen.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = "11")
+                      Knopf(f, "Apply")
+                      Assert.That(My.Settings.FontRegisterKlein.Size, [Is].EqualTo(11.0F))
+                      Knopf(f, "Cancel")
+                  End Sub)
+        Assert.That(My.Settings.FontRegisterKlein.Size, [Is].EqualTo(11.0F))
+    End Sub
+
     Private Sub SchriftgrößeWählen(ByVal f As Form, ByVal größe As String)
         Dim größen As ListBox = Steuerelemente(f).OfType(Of ListBox).First(Function(l) IsNumeric(l.Text))
         größen.SelectedIndex = größen.Items.Cast(Of Object).ToList().FindIndex(Function(i) i.ToString() = größe)
@@ -170,7 +184,9 @@ Public Class HauptfensterTests
         BeiDialog(Sub() FormMain.SpeichernToolStripMenuItem.PerformClick(), "Save As", Sub(d) DateiWählen(d, datei, "Save"))
         Assert.That(File.Exists(datei), [Is].True)
 
+        My.Settings.FontFrei3 = New Font("Arial", 20)
         FormMain.NeuToolStripMenuItem.PerformClick()
+        Assert.That(My.Settings.FontFrei3.Size, [Is].EqualTo(8.0F))
         Assert.That(My.Settings.Titel, [Is].EqualTo(""))
         Assert.That(My.Settings.FreierText1d, [Is].EqualTo(""))
         Assert.That(My.Settings.HintergrundArt, [Is].EqualTo(0))
