@@ -1529,6 +1529,9 @@ Public Class ClassPrg
                 prg.recTextFrei3 = New RectangleF(My.Settings.FontFrei3PositionX, My.Settings.FontFrei3PositionY, 0, 0)
             End If
 
+            ' The label's own drawing ends here; the shareware line and the caller's cut marks
+            ' are not clipped to the label.
+            gr.ResetClip()
             If Not prg.vollversion And drucken Then
                 If Not My.Settings.Gedreht Then
                     gr.DrawString("SYDENOR-Ordnerlabel - Sharewareversion", New System.Drawing.Font("Arial", 7), System.Drawing.Brushes.Black, 10, 20)

@@ -70,6 +70,7 @@ Partial Class FormBild
         '
         Me.NumericUpDownGröße.DecimalPlaces = 2
         Me.NumericUpDownGröße.Location = New System.Drawing.Point(68, 99)
+        Me.NumericUpDownGröße.Maximum = New Decimal(New Integer() {297, 0, 0, 0})
         Me.NumericUpDownGröße.Minimum = New Decimal(New Integer() {2, 0, 0, 0})
         Me.NumericUpDownGröße.Name = "NumericUpDownGröße"
         Me.NumericUpDownGröße.Size = New System.Drawing.Size(54, 20)

@@ -19,7 +19,8 @@ Public Class FormBild
 
 
     Private Sub FormBild_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' Throws unless the stored size lies within the control's 2 to 100 range.
+        ' The control's 2 to 297 range holds every size paintLabel stores for a label of up to
+        ' 297 mm (FormGröße's largest width).
         NumericUpDownGröße.Value = CDec(My.Settings.Bildgröße)
         Try
             If Not IsNothing(prg.Bild) Then PictureBoxVorschau.BackgroundImage = prg.Bild
@@ -39,6 +40,7 @@ Public Class FormBild
 
     Private Sub ButtonLöschen_Click(sender As Object, e As EventArgs) Handles ButtonLöschen.Click
         prg.Bild = Nothing
+        My.Settings.Bildpfad = ""
         Try
             PictureBoxVorschau.BackgroundImage = Nothing
         Catch ex As Exception

@@ -90,7 +90,8 @@ Public Class FormDrucken
         If erg = Windows.Forms.DialogResult.OK Then
             druckanzahl = 0
             ' Mono's print preview leaves its preview controller on the document; printing needs
-            ' the standard one back.
+            ' the standard one back. The preview puts its own on again only when the document holds
+            ' no PrintControllerWithStatusDialog, so after printing the documents get a plain one.
             Me.PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
             Me.PrintDocument2.PrintController = New PrintControllerWithStatusDialog(New StandardPrintController)
             If prg.Label Then
@@ -100,6 +101,8 @@ Public Class FormDrucken
                 Me.PrintDocument2.PrinterSettings = Me.PrintDialog1.PrinterSettings
                 Me.PrintDocument2.Print()
             End If
+            Me.PrintDocument1.PrintController = New StandardPrintController
+            Me.PrintDocument2.PrintController = New StandardPrintController
         End If
     End Sub
 

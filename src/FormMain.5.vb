@@ -108,9 +108,9 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub NumericUpDownRegisterNummer_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDownRegisterNummer.ValueChanged
-        ' Only a change made by the user while the control has focus reloads the text boxes.
-        ' Setting Value from code leaves the current texts alone.
-        If NumericUpDownRegisterNummer.Focused = True Then
+        ' Every change reloads the text boxes, also a click on the arrows, which under Mono leaves
+        ' the focus elsewhere. Mono raises ValueChanged already in InitializeComponent, before init.
+        If Not IsNothing(prg) Then
             ' Column 1 of TextRegister holds the title, 2 the description and 3 the text.
             TextBoxRegisterTitel.Text = prg.TextRegister(NumericUpDownRegisterNummer.Value, 1)
             TextBoxRegisterBeschreibung.Text = prg.TextRegister(NumericUpDownRegisterNummer.Value, 2)

@@ -42,6 +42,19 @@ Partial Public Class FormMain
         TrackBarTransparenz.Value = My.Settings.MusterTransparenz
         TrackBarFarbverschiebung.Value = My.Settings.MusterFarbverschiebung
         CheckBoxGedreht.Checked = My.Settings.Gedreht
+        ' The stored pictures; an empty path or a file that is gone leaves the picture at Nothing.
+        Try
+            prg.Bild = Image.FromFile(My.Settings.Bildpfad)
+        Catch ex As Exception
+        End Try
+        Try
+            prg.bildHintergrund = New Bitmap(My.Settings.HintergrundFile)
+        Catch ex As Exception
+        End Try
+        Try
+            prg.bildMuster = New Bitmap(My.Settings.MusterFile)
+        Catch ex As Exception
+        End Try
         setLabelText(1)
         TextBoxRegisterTitel.Text = prg.TextRegister(1, 1)
         TextBoxRegisterBeschreibung.Text = prg.TextRegister(1, 2)

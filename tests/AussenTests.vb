@@ -100,9 +100,75 @@ Public Class AussenTests
     Public Sub ZweiLabelsUndDasRegisterblattDrucken()
         Dim ordner As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
         Assert.That(Drucken(ordner, 2), [Is].EqualTo(1))
+        VorschauDrucktNicht(Sub() FormMain.ButtonVorschau.PerformClick())
         FormMain.TabControl1.SelectedIndex = 1
         Assert.That(Drucken(ordner, 1), [Is].EqualTo(13))
+        BeiDialog(Of FormDrucken)(Sub() FormMain.ButtonDrucken.PerformClick(),
+                                  Sub(f)
+                                      VorschauDrucktNicht(Sub() f.ButtonVorschau.PerformClick())
+                                      f.ButtonAbbruch.PerformClick()
+                                  End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Runs aktion, which opens the print preview, lets it draw and closes it: the printer must get
+    ''' no job. The preview's error box is closed, so that the test fails instead of hanging.
+    ''' </summary>
+    Private Sub VorschauDrucktNicht(ByVal aktion As Action)
+        Dim aufträge As Integer = Druckaufträge()
+        Dim wächter As New Timer With {.Interval = 100}
+        AddHandler wächter.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Text = "Error").ToArray()
+                                         f.Close()
+                                     Next
+                                 End Sub
+        wächter.Start()
+        Try
+            BeiDialog(aktion, Function(f) TypeOf f Is PrintPreviewDialog,
+                      Sub(f)
+                          Warten(1500)
+                          f.Close()
+                      End Sub)
+        Finally
+            wächter.Dispose()
+        End Try
+        Assert.That(Druckaufträge(), [Is].EqualTo(aufträge), "Die Vorschau hat gedruckt")
+    End Sub
+
+    <Test>
+    Public Sub SchnittmarkenOhneMusterWerdenGanzGedruckt()
+        My.Settings.MusterBild = 0
+        My.Settings.Musterart = 0
+        My.Settings.Schnittmarken = True
+        Dim vorschau As New Printing.PreviewPrintController
+        FormDrucken.PrintDocument1.PrintController = vorschau
+        prg.vorschau = True
+        Try
+            FormDrucken.PrintDocument1.Print()
+        Finally
+            prg.vorschau = False
+        End Try
+        Dim seite As Bitmap = vorschau.GetPreviewPageInfo()(0).Image
+        Dim proMm As Single
+        Using g As Graphics = Graphics.FromImage(seite)
+            proMm = g.DpiX / 25.4F
+        End Using
+        ' The right arm of the lower right cross lies outside the label.
+        Dim x As Integer = (My.Settings.SeiteRandLinks + My.Settings.Breite + 1.5F) * proMm
+        Dim y As Integer = (My.Settings.SeiteRandOben + My.Settings.Höhe) * proMm
+        Dim dunkel As Boolean = Enumerable.Range(y - 2, 5).Any(Function(i) seite.GetPixel(x, i).A > 128 AndAlso seite.GetPixel(x, i).GetBrightness() < 0.5)
+        Assert.That(dunkel, [Is].True)
+    End Sub
+
+    ''' <summary>
+    ''' The jobs the printer has received so far (CUPS keeps the finished ones).
+    ''' </summary>
+    Private Function Druckaufträge() As Integer
+        Dim lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim ausgabe As String = lpstat.StandardOutput.ReadToEnd()
+        lpstat.WaitForExit()
+        Return ausgabe.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
 
     ''' <summary>
     ''' Prints labels 1 to bis through FormDrucken and the print dialog; gives the pages of the PDF

@@ -140,12 +140,19 @@ Public Class HauptfensterTests
     <Test>
     Public Sub RegisterTexteJeRegister()
         FormMain.TabControl1.SelectedIndex = 1
-        FormMain.NumericUpDownRegisterNummer.Value = 4
+        FormMain.NumericUpDownRegisterNummer.Value = 3
         FormMain.TextBoxRegisterTitel.Focus()
+        FormMain.TextBoxRegisterTitel.Text = "Bank"
+        ' The arrow, as Mono clicks it: the focus stays in the title box.
+        FormMain.NumericUpDownRegisterNummer.UpButton()
+        Assert.That(FormMain.TextBoxRegisterTitel.Text, [Is].Empty)
         FormMain.TextBoxRegisterTitel.Text = "Versicherungen"
         Assert.That(prg.TextRegister(4, 1), [Is].EqualTo("Versicherungen"))
+        FormMain.NumericUpDownRegisterNummer.DownButton()
+        Assert.That(FormMain.TextBoxRegisterTitel.Text, [Is].EqualTo("Bank"))
         Assert.That(prg.Label, [Is].False)
         Assert.That(prg.BmpText.Height, [Is].GreaterThan(prg.BmpText.Width))
+        prg.TextRegister(3, 1) = ""
         prg.TextRegister(4, 1) = ""
     End Sub
 
@@ -164,12 +171,28 @@ Public Class HauptfensterTests
                                End Sub)
         Assert.That(prg.Bild, [Is].Not.Null)
         Assert.That(prg.recBild.Width, [Is].GreaterThan(0))
+        ' The widest label: the picture takes the whole width, which FormBild must still show.
+        LabelGröße(297, 60, 0)
+        Assert.That(My.Settings.Bildgröße, [Is].EqualTo(297.0F))
         BeiDialog(Of FormBild)(Sub() FormMain.ToolStripButtonBild.PerformClick(),
                                Sub(f)
+                                   Assert.That(f.NumericUpDownGröße.Value, [Is].EqualTo(297D))
                                    f.ButtonLöschen.PerformClick()
                                    f.ButtonOk.PerformClick()
                                End Sub)
         Assert.That(prg.Bild, [Is].Null)
+        Assert.That(My.Settings.Bildpfad, [Is].Empty)
+        LabelGröße(60, 190, 5)
+    End Sub
+
+    Private Sub LabelGröße(ByVal breite As Decimal, ByVal höhe As Decimal, ByVal rand As Decimal)
+        BeiDialog(Of FormGröße)(Sub() FormMain.ToolStripButtonKartengröße.PerformClick(),
+                                Sub(f)
+                                    f.NumericUpDownBreite.Value = breite
+                                    f.NumericUpDownHöhe.Value = höhe
+                                    f.NumericUpDownRand.Value = rand
+                                    f.ButtonOk.PerformClick()
+                                End Sub)
     End Sub
 
     <Test>

@@ -22,9 +22,36 @@ Public Class ZuletztTests
     End Sub
 
     <Test>
-    Public Sub BeendenSchließtDasHauptfenster()
+    Public Sub BeendenUndNeustartLädtDieGespeichertenBilder()
+        My.Settings.Bildpfad = IO.Path.Combine(prg.PfadMuster, "SF_Muster0001.jpg")
+        My.Settings.HintergrundArt = 3
+        My.Settings.HintergrundFile = IO.Path.Combine(prg.PfadMuster, "SF_Muster0002.jpg")
+        My.Settings.MusterFile = IO.Path.Combine(prg.PfadMuster, "SF_Muster0003.jpg")
         Dim fenster As Form = FormMain
-        FormMain.BeendenToolStripMenuItem.PerformClick()
+        Neustart()
         Assert.That(fenster.IsDisposed, [Is].True)
+        Assert.That(prg.Bild, [Is].Not.Null)
+        Assert.That(prg.bildMuster, [Is].Not.Null)
+        Dim ecke As Color = prg.BmpText.GetPixel(3, prg.BmpText.Height - 3)
+        Assert.That(ecke.ToArgb, [Is].EqualTo(CType(prg.bildHintergrund, Bitmap).GetPixel(3, 3).ToArgb))
+
+        ' A picture whose file is gone stays away, without a message.
+        My.Settings.Bildpfad = IO.Path.Combine(prg.PfadMuster, "gibt-es-nicht.jpg")
+        Neustart()
+        Assert.That(prg.Bild, [Is].Null)
+        My.Settings.Bildpfad = ""
+        My.Settings.HintergrundArt = 0
+        My.Settings.HintergrundFile = ""
+        My.Settings.MusterFile = ""
+        FormMain.BeendenToolStripMenuItem.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Datei > Beenden, then a new start, which begins without prg as a new process does.
+    ''' </summary>
+    Private Sub Neustart()
+        FormMain.BeendenToolStripMenuItem.PerformClick()
+        prg = Nothing
+        ProgrammStarten()
     End Sub
 End Class
