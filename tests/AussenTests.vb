@@ -164,10 +164,17 @@ Public Class AussenTests
     ''' The jobs the printer has received so far (CUPS keeps the finished ones).
     ''' </summary>
     Private Function Druckaufträge() As Integer
-        Dim lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim ausgabe As String = lpstat.StandardOutput.ReadToEnd()
-        lpstat.WaitForExit()
-        Return ausgabe.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+        Return Ausgabe("lpstat", "-W all -o PDF").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
+
+    ''' <summary>
+    ''' What a command of this machine prints.
+    ''' </summary>
+    Private Function Ausgabe(ByVal programm As String, ByVal argumente As String) As String
+        Dim befehl As Process = Process.Start(New ProcessStartInfo(programm, argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text As String = befehl.StandardOutput.ReadToEnd()
+        befehl.WaitForExit()
+        Return text
     End Function
 
     ''' <summary>
@@ -190,9 +197,6 @@ Public Class AussenTests
         Next
         Assert.That(neu, [Is].Not.Null, "Der Drucker hat kein PDF geschrieben")
         Threading.Thread.Sleep(1000)
-        Dim info As Process = Process.Start(New ProcessStartInfo("pdfinfo", """" & neu & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim ausgabe As String = info.StandardOutput.ReadToEnd()
-        info.WaitForExit()
-        Return CInt(ausgabe.Split({vbLf}, StringSplitOptions.None).First(Function(z) z.StartsWith("Pages:")).Substring(6).Trim())
+        Return CInt(Ausgabe("pdfinfo", """" & neu & """").Split({vbLf}, StringSplitOptions.None).First(Function(z) z.StartsWith("Pages:")).Substring(6).Trim())
     End Function
 End Class

@@ -164,6 +164,7 @@ Public Class HauptfensterTests
 
     <Test>
     Public Sub BildWählenUndLöschen()
+        Dim breite As Decimal = My.Settings.Breite, höhe As Decimal = My.Settings.Höhe, rand As Decimal = My.Settings.Textrand
         BeiDialog(Of FormBild)(Sub() FormMain.ToolStripButtonBild.PerformClick(),
                                Sub(f)
                                    BeiDialog(Sub() f.ButtonDurchsuchen.PerformClick(), Function(d) d IsNot f, Sub(d) DateiWählen(d, Path.Combine(prg.PfadMuster, "SF_Muster0002.jpg"), "Open"))
@@ -182,17 +183,7 @@ Public Class HauptfensterTests
                                End Sub)
         Assert.That(prg.Bild, [Is].Null)
         Assert.That(My.Settings.Bildpfad, [Is].Empty)
-        LabelGröße(60, 190, 5)
-    End Sub
-
-    Private Sub LabelGröße(ByVal breite As Decimal, ByVal höhe As Decimal, ByVal rand As Decimal)
-        BeiDialog(Of FormGröße)(Sub() FormMain.ToolStripButtonKartengröße.PerformClick(),
-                                Sub(f)
-                                    f.NumericUpDownBreite.Value = breite
-                                    f.NumericUpDownHöhe.Value = höhe
-                                    f.NumericUpDownRand.Value = rand
-                                    f.ButtonOk.PerformClick()
-                                End Sub)
+        LabelGröße(breite, höhe, rand)
     End Sub
 
     <Test>

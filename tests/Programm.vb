@@ -76,6 +76,19 @@ Public MustInherit Class Programm
         BeiDialog(aktion, Function(f) f.Text = titel, antwort)
     End Sub
 
+    ''' <summary>
+    ''' Sets the label's size and text margin through toolbar "Größe" (FormGröße, Ok).
+    ''' </summary>
+    Protected Sub LabelGröße(ByVal breite As Decimal, ByVal höhe As Decimal, ByVal rand As Decimal)
+        BeiDialog(Of FormGröße)(Sub() FormMain.ToolStripButtonKartengröße.PerformClick(),
+                                Sub(f)
+                                    f.NumericUpDownBreite.Value = breite
+                                    f.NumericUpDownHöhe.Value = höhe
+                                    f.NumericUpDownRand.Value = rand
+                                    f.ButtonOk.PerformClick()
+                                End Sub)
+    End Sub
+
     Protected Function Steuerelemente(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(Steuerelemente(k)))
     End Function

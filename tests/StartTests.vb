@@ -18,19 +18,9 @@ Public Class StartTests
 
     <Test>
     Public Sub GrößeÄndertDasVorschaubild()
-        BeiDialog(Of FormGröße)(Sub() FormMain.ToolStripButtonKartengröße.PerformClick(),
-                                Sub(f)
-                                    f.NumericUpDownBreite.Value = 190
-                                    f.NumericUpDownHöhe.Value = 36
-                                    f.ButtonOk.PerformClick()
-                                End Sub)
+        LabelGröße(190, 36, My.Settings.Textrand)
         Assert.That(prg.BmpText.Width / prg.BmpText.Height, [Is].EqualTo(190 / 36).Within(0.1))
-        BeiDialog(Of FormGröße)(Sub() FormMain.ToolStripButtonKartengröße.PerformClick(),
-                                Sub(f)
-                                    f.NumericUpDownBreite.Value = 60
-                                    f.NumericUpDownHöhe.Value = 190
-                                    f.ButtonOk.PerformClick()
-                                End Sub)
+        LabelGröße(60, 190, My.Settings.Textrand)
         Assert.That(prg.BmpText.Width / prg.BmpText.Height, [Is].EqualTo(60 / 190).Within(0.02))
     End Sub
 
