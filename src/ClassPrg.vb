@@ -119,6 +119,7 @@ Public Class ClassPrg
             Else
                 paintRegister(g, 0)
             End If
+            g.Dispose()
 
         End If
         FormMain.PictureBox1.Invalidate()
@@ -139,12 +140,14 @@ Public Class ClassPrg
             newbmp = New System.Drawing.Bitmap(image.Width, CInt(image.Width / spalteSOLL), PixelFormat.Format24bppRgb) 'create new Bitmap for Spalte
             Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(newbmp) 'new Graphics
             g.DrawImage(image, 0, 0 - (image.Height - newbmp.Height) \ 2, image.Width, image.Height) 'Draw at the same point and scale of the old
+            g.Dispose()
             Return newbmp
         ElseIf bildIST > spalteSOLL Then
             'falls breite zu groß: horizontal beschneiden
             newbmp = New System.Drawing.Bitmap(image.Height * spalteSOLL, image.Height, PixelFormat.Format24bppRgb) 'create new Bitmap for Spalte
             Dim g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(newbmp) 'new Graphics
             g.DrawImage(image, 0 - (image.Width - newbmp.Width) \ 2, 0, image.Width, image.Height) 'Draw at the same point and scale of the old
+            g.Dispose()
             Return newbmp
         Else
             'kein beschneiden
@@ -1130,6 +1133,12 @@ Public Class ClassPrg
 
         End Select
         gr.ResetClip()
+        ' The brushes, the attributes and a cropped copy are this call's own; Muster is the caller's.
+        tb.Dispose()
+        sb.Dispose()
+        lgb.Dispose()
+        att.Dispose()
+        If bmp IsNot Muster Then bmp.Dispose()
     End Sub
 
     Sub paintLabel(ByVal gr As System.Drawing.Graphics, ByVal nr As Integer)
@@ -1246,10 +1255,14 @@ Public Class ClassPrg
                 End Try
             Else
                 If My.Settings.Musterart > 0 Then
-                    paintMuster(gr, rec, My.Settings.MusterSchnitt, New Bitmap(prg.PfadMuster & "SF_Muster0001.jpg"), False)
+                    Using bild As New Bitmap(prg.PfadMuster & "SF_Muster0001.jpg")
+                        paintMuster(gr, rec, My.Settings.MusterSchnitt, bild, False)
+                    End Using
                 Else
                     If My.Settings.MusterBild > 0 Then
-                        paintMuster(gr, rec, My.Settings.MusterSchnitt, New Bitmap(prg.PfadMuster & "SF_Muster" & My.Settings.MusterBild.ToString("0000") & ".jpg"), False)
+                        Using bild As New Bitmap(prg.PfadMuster & "SF_Muster" & My.Settings.MusterBild.ToString("0000") & ".jpg")
+                            paintMuster(gr, rec, My.Settings.MusterSchnitt, bild, False)
+                        End Using
                     End If
                 End If
             End If
@@ -1275,8 +1288,8 @@ Public Class ClassPrg
                     recBild.Height = My.Settings.Bildgröße / bildIST
                 Else
                     'vertikal
-                    recBild.Width = My.Settings.Bildgröße
-                    recBild.Height = My.Settings.Bildgröße / bildIST
+                    recBild.Width = My.Settings.Bildgröße * bildIST
+                    recBild.Height = My.Settings.Bildgröße
                 End If
 
                 'X-Position
@@ -1447,7 +1460,7 @@ Public Class ClassPrg
 
                 prg.recTextFrei1 = New RectangleF(My.Settings.FontFrei1PositionX, My.Settings.FontFrei1PositionY, gr.MeasureString(t1, My.Settings.FontFrei1, recText.Width, stfb).Width, gr.MeasureString(t1, My.Settings.FontFrei1, recText.Width, stfb).Height)
             Else
-                prg.recTextFrei1 = New RectangleF(My.Settings.FontFrei3PositionX, My.Settings.FontFrei3PositionY, 0, 0)
+                prg.recTextFrei1 = New RectangleF(My.Settings.FontFrei1PositionX, My.Settings.FontFrei1PositionY, 0, 0)
             End If
             'Freier Text 2
             If t2 <> "" Then
@@ -1486,7 +1499,7 @@ Public Class ClassPrg
                 gr1.DrawString(t2, My.Settings.FontFrei2, sb2, New RectangleF(My.Settings.FontFrei2PositionX, My.Settings.FontFrei2PositionY, recText.Width, recText.Height), stfb)
                 prg.recTextFrei2 = New RectangleF(My.Settings.FontFrei2PositionX, My.Settings.FontFrei2PositionY, gr.MeasureString(t2, My.Settings.FontFrei2, recText.Width, stfb).Width, gr.MeasureString(t2, My.Settings.FontFrei2, recText.Width, stfb).Height)
             Else
-                prg.recTextFrei2 = New RectangleF(My.Settings.FontFrei3PositionX, My.Settings.FontFrei3PositionY, 0, 0)
+                prg.recTextFrei2 = New RectangleF(My.Settings.FontFrei2PositionX, My.Settings.FontFrei2PositionY, 0, 0)
             End If
 
             'Freier Text 3
@@ -1528,6 +1541,7 @@ Public Class ClassPrg
             Else
                 prg.recTextFrei3 = New RectangleF(My.Settings.FontFrei3PositionX, My.Settings.FontFrei3PositionY, 0, 0)
             End If
+            gr2.Dispose()
 
             ' The label's own drawing ends here; the shareware line and the caller's cut marks
             ' are not clipped to the label.

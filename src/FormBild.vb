@@ -2,13 +2,17 @@ Public Class FormBild
 
     Private Sub ButtonDurchsuchen_Click(sender As Object, e As EventArgs) Handles ButtonDurchsuchen.Click
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' The path is stored before loading, so it stays set even if the file cannot be read.
-            My.Settings.Bildpfad = OpenFileDialog1.FileName
             Try
-                ' FromFile keeps the file locked until this image is disposed.
-                prg.Bild = Image.FromFile(My.Settings.Bildpfad)
+                ' FromFile keeps the file locked until this image is disposed, so the previous
+                ' image is disposed once the new one has replaced it.
+                Dim alt As Image = prg.Bild
+                prg.Bild = Image.FromFile(OpenFileDialog1.FileName)
+                ' The path is stored only for a file that could be read.
+                My.Settings.Bildpfad = OpenFileDialog1.FileName
                 PictureBoxVorschau.BackgroundImage = prg.Bild
+                If Not IsNothing(alt) Then alt.Dispose()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         End If
         ' Also reached on cancel or a failed load, so the size is stored and the label redrawn

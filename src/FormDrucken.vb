@@ -151,8 +151,8 @@ Public Class FormDrucken
             e.Graphics.ResetTransform()
             If prg.vorschau = False Then
                 ' Applied only when printing, so the preview is not shifted by the printer's hard
-                ' margins.
-                e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 2.56, -e.PageSettings.HardMarginY / 2.56)
+                ' margins. These are in hundredths of an inch, 0.254 mm each.
+                e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX * 0.254F, -e.PageSettings.HardMarginY * 0.254F)
                 e.Graphics.TranslateTransform(My.Settings.DruckAusgleichX, My.Settings.DruckAusgleichY)
             End If
             e.Graphics.TranslateTransform(My.Settings.SeiteRandLinks, My.Settings.SeiteRandOben)
@@ -187,6 +187,7 @@ Public Class FormDrucken
                 e.Graphics.DrawLine(Schnittmarke, -2, My.Settings.Höhe, 2, My.Settings.Höhe)
                 e.Graphics.DrawLine(Schnittmarke, My.Settings.Breite - 2, My.Settings.Höhe, My.Settings.Breite + 2, My.Settings.Höhe)
                 e.Graphics.DrawLine(Schnittmarke, My.Settings.Breite, My.Settings.Höhe - 2, My.Settings.Breite, My.Settings.Höhe + 2)
+                Schnittmarke.Dispose()
             End If
             druckanzahl += 1
             If druckanzahl = labelanzahl Then
@@ -222,7 +223,7 @@ Public Class FormDrucken
         e.Graphics.ResetTransform()
         e.PageSettings.Landscape = False
         If prg.vorschau = False Then
-            e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 2.56, -e.PageSettings.HardMarginY / 2.56)
+            e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX * 0.254F, -e.PageSettings.HardMarginY * 0.254F)
             e.Graphics.TranslateTransform(My.Settings.DruckAusgleichX, My.Settings.DruckAusgleichY)
         End If
         prg.paintRegister(e.Graphics, registerNR)
@@ -233,6 +234,7 @@ Public Class FormDrucken
             e.Graphics.DrawLine(Schnittmarke, 225, 10, 225, 200)
             Schnittmarke.DashStyle = Drawing2D.DashStyle.Solid
             If registerNR = 0 Then e.Graphics.DrawLine(Schnittmarke, 10.0F, 148.5F, 12.0F, 148.5F) Else e.Graphics.DrawLine(Schnittmarke, 10, 105, 12, 105)
+            Schnittmarke.Dispose()
         End If
         If Not prg.vollversion Then
             ' Rotates about the page origin and is undone afterwards, so later drawing is not

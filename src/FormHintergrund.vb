@@ -48,9 +48,11 @@ Public Class FormHintergrund
         Try
             Dim bild As Image = New Bitmap(OpenFileDialog1.FileName)
             If auswahl = "Muster" Then
+                If Not IsNothing(prg.bildMuster) Then prg.bildMuster.Dispose()
                 prg.bildMuster = bild
                 My.Settings.MusterFile = OpenFileDialog1.FileName
             Else
+                If Not IsNothing(prg.bildHintergrund) Then prg.bildHintergrund.Dispose()
                 prg.bildHintergrund = bild
                 My.Settings.HintergrundFile = OpenFileDialog1.FileName
             End If

@@ -24,9 +24,9 @@ Partial Public Class FormMain
             ' Values 1 and 2 draw the moved image at the drag offset alone. Value 3 also adds the
             ' saved image position scaled by prg.Zoom. Zero or negative values draw nothing.
             If (Not prg.verschieben = 3) And prg.verschieben > 0 Then
-                e.Graphics.DrawImage(prg.bmpverschieben, (prg.diffX / prg.mmX + x_diff / prg.mmX), (prg.diffY / prg.mmY + y_diff / prg.mmX))
+                e.Graphics.DrawImage(prg.bmpverschieben, (prg.diffX / prg.mmX + x_diff / prg.mmX), (prg.diffY / prg.mmY + y_diff / prg.mmY))
             ElseIf prg.verschieben = 3 Then
-                e.Graphics.DrawImage(prg.bmpverschieben, (prg.diffX / prg.mmX + x_diff / prg.mmX) + My.Settings.BildPositionX * prg.Zoom, (prg.diffY / prg.mmY + y_diff / prg.mmX) + My.Settings.BildPositionY * prg.Zoom)
+                e.Graphics.DrawImage(prg.bmpverschieben, (prg.diffX / prg.mmX + x_diff / prg.mmX) + My.Settings.BildPositionX * prg.Zoom, (prg.diffY / prg.mmY + y_diff / prg.mmY) + My.Settings.BildPositionY * prg.Zoom)
             End If
         End If
     End Sub

@@ -33,8 +33,8 @@ Partial Public Class FormMain
             My.Settings.Verzeichnis = Path.GetDirectoryName(OD.FileName)
             Try
 
-                ' OpenOrCreate keeps an existing file and writes from its start.
-                Dim fs As New FileStream(OD.FileName, FileMode.OpenOrCreate, FileAccess.Write)
+                ' Create empties an existing file before writing.
+                Using fs As New FileStream(OD.FileName, FileMode.Create, FileAccess.Write)
                 Dim sw As New IO.BinaryWriter(fs)
 
                 ' BinaryWriter picks each value's width from its .NET type. Strings get a length
@@ -277,9 +277,9 @@ Partial Public Class FormMain
                     Dim I As Integer = 0
                     sw.Write(I)
                 End If
-                ' Closing the stream also ends the file. Nothing is written after the background
-                ' image.
-                fs.Close()
+                ' End Using closes the stream, also when writing fails. Nothing is written after the
+                ' background image.
+                End Using
 
 
             Catch ex As Exception

@@ -33,7 +33,7 @@ Partial Public Class FormMain
                 My.Settings.FreierText2 = ""
                 My.Settings.FreierText3 = ""
 
-                Dim DateiStream As New System.IO.FileStream(FenamenOeffnen.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                Using DateiStream As New System.IO.FileStream(FenamenOeffnen.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 Dim r As New System.IO.BinaryReader(DateiStream)
 
                 Dim zz As Integer
@@ -452,7 +452,7 @@ Partial Public Class FormMain
                     End Try
                 End If
 
-                DateiStream.Close()
+                End Using
 
                 ' A value outside a TrackBar's Minimum/Maximum throws. The message box then
                 ' reports it, after all settings have been read.

@@ -431,8 +431,10 @@ Module ModuleInit
             ReDim prg.Schnitt(100)
             For i = 0 To 100
                 prg.Schnitt(i) = New Bitmap(94, 75)
-                Graphics.FromImage(prg.Schnitt(i)).Clear(Color.White)
-                prg.paintMuster(Graphics.FromImage(prg.Schnitt(i)), New RectangleF(0, 0, 94, 75), i)
+                Using g As Graphics = Graphics.FromImage(prg.Schnitt(i))
+                    g.Clear(Color.White)
+                    prg.paintMuster(g, New RectangleF(0, 0, 94, 75), i)
+                End Using
             Next
         Catch ex As Exception
             ' Any failure above ends up here, including missing pattern files, and init then

@@ -140,25 +140,57 @@ Public Class AussenTests
         My.Settings.MusterBild = 0
         My.Settings.Musterart = 0
         My.Settings.Schnittmarken = True
-        Dim vorschau As New Printing.PreviewPrintController
-        FormDrucken.PrintDocument1.PrintController = vorschau
-        prg.vorschau = True
+        Dim seite As Bitmap = Seitenbild(True, Nothing)
+        ' The right arm of the lower right cross lies outside the label.
+        Assert.That(Dunkel(seite, My.Settings.SeiteRandLinks + My.Settings.Breite + 1.5F, My.Settings.SeiteRandOben + My.Settings.Höhe), [Is].True)
+    End Sub
+
+    <Test>
+    Public Sub DruckenZiehtDieHartenRänderInMillimeternAb()
+        My.Settings.MusterBild = 0
+        My.Settings.Musterart = 0
+        My.Settings.Schnittmarken = True
+        Dim rand As Single = My.Settings.SeiteRandLinks
+        My.Settings.SeiteRandLinks = 40
+        Dim seite As Bitmap
+        Try
+            ' A printer that cannot print the paper's left inch (100 hundredths of an inch, 25.4 mm).
+            seite = Seitenbild(False, Sub(s, e) GetType(Printing.PageSettings).GetField("hardMarginX", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(e.PageSettings, 100.0F))
+        Finally
+            My.Settings.SeiteRandLinks = rand
+        End Try
+        ' The left arm of the upper left cross, 25.4 mm left of where the preview puts it.
+        Assert.That(Dunkel(seite, 40 + My.Settings.DruckAusgleichX - 25.4F - 1.5F, My.Settings.SeiteRandOben + My.Settings.DruckAusgleichY), [Is].True)
+    End Sub
+
+    ''' <summary>
+    ''' The first page of FormDrucken's labels, drawn as the preview (vorschau) or as the printer
+    ''' gets it; seiteneinstellung may change the page settings first.
+    ''' </summary>
+    Private Function Seitenbild(ByVal vorschau As Boolean, ByVal seiteneinstellung As Printing.QueryPageSettingsEventHandler) As Bitmap
+        Dim controller As New Printing.PreviewPrintController
+        FormDrucken.PrintDocument1.PrintController = controller
+        If seiteneinstellung IsNot Nothing Then AddHandler FormDrucken.PrintDocument1.QueryPageSettings, seiteneinstellung
+        prg.vorschau = vorschau
         Try
             FormDrucken.PrintDocument1.Print()
         Finally
             prg.vorschau = False
+            If seiteneinstellung IsNot Nothing Then RemoveHandler FormDrucken.PrintDocument1.QueryPageSettings, seiteneinstellung
         End Try
-        Dim seite As Bitmap = vorschau.GetPreviewPageInfo()(0).Image
+        Return controller.GetPreviewPageInfo()(0).Image
+    End Function
+
+    ''' <summary>
+    ''' Whether the page is dark at (x, y) millimetres, or up to 2 pixels above or below.
+    ''' </summary>
+    Private Function Dunkel(ByVal seite As Bitmap, ByVal x As Single, ByVal y As Single) As Boolean
         Dim proMm As Single
         Using g As Graphics = Graphics.FromImage(seite)
             proMm = g.DpiX / 25.4F
         End Using
-        ' The right arm of the lower right cross lies outside the label.
-        Dim x As Integer = (My.Settings.SeiteRandLinks + My.Settings.Breite + 1.5F) * proMm
-        Dim y As Integer = (My.Settings.SeiteRandOben + My.Settings.Höhe) * proMm
-        Dim dunkel As Boolean = Enumerable.Range(y - 2, 5).Any(Function(i) seite.GetPixel(x, i).A > 128 AndAlso seite.GetPixel(x, i).GetBrightness() < 0.5)
-        Assert.That(dunkel, [Is].True)
-    End Sub
+        Return Enumerable.Range(CInt(y * proMm) - 2, 5).Any(Function(i) seite.GetPixel(CInt(x * proMm), i).A > 128 AndAlso seite.GetPixel(CInt(x * proMm), i).GetBrightness() < 0.5)
+    End Function
 
     ''' <summary>
     ''' The jobs the printer has received so far (CUPS keeps the finished ones).
