@@ -137,9 +137,6 @@ Public Class AussenTests
 
     <Test>
     Public Sub SchnittmarkenOhneMusterWerdenGanzGedruckt()
-        My.Settings.MusterBild = 0
-        My.Settings.Musterart = 0
-        My.Settings.Schnittmarken = True
         Dim seite As Bitmap = Seitenbild(True, Nothing)
         ' The right arm of the lower right cross lies outside the label.
         Assert.That(Dunkel(seite, My.Settings.SeiteRandLinks + My.Settings.Breite + 1.5F, My.Settings.SeiteRandOben + My.Settings.Höhe), [Is].True)
@@ -147,9 +144,6 @@ Public Class AussenTests
 
     <Test>
     Public Sub DruckenZiehtDieHartenRänderInMillimeternAb()
-        My.Settings.MusterBild = 0
-        My.Settings.Musterart = 0
-        My.Settings.Schnittmarken = True
         Dim rand As Single = My.Settings.SeiteRandLinks
         My.Settings.SeiteRandLinks = 40
         Dim seite As Bitmap
@@ -164,10 +158,13 @@ Public Class AussenTests
     End Sub
 
     ''' <summary>
-    ''' The first page of FormDrucken's labels, drawn as the preview (vorschau) or as the printer
-    ''' gets it; seiteneinstellung may change the page settings first.
+    ''' The first page of FormDrucken's labels with cut marks and no pattern, drawn as the preview
+    ''' (vorschau) or as the printer gets it; seiteneinstellung may change the page settings first.
     ''' </summary>
     Private Function Seitenbild(ByVal vorschau As Boolean, ByVal seiteneinstellung As Printing.QueryPageSettingsEventHandler) As Bitmap
+        My.Settings.MusterBild = 0
+        My.Settings.Musterart = 0
+        My.Settings.Schnittmarken = True
         Dim controller As New Printing.PreviewPrintController
         FormDrucken.PrintDocument1.PrintController = controller
         If seiteneinstellung IsNot Nothing Then AddHandler FormDrucken.PrintDocument1.QueryPageSettings, seiteneinstellung
@@ -189,7 +186,8 @@ Public Class AussenTests
         Using g As Graphics = Graphics.FromImage(seite)
             proMm = g.DpiX / 25.4F
         End Using
-        Return Enumerable.Range(CInt(y * proMm) - 2, 5).Any(Function(i) seite.GetPixel(CInt(x * proMm), i).A > 128 AndAlso seite.GetPixel(CInt(x * proMm), i).GetBrightness() < 0.5)
+        Dim spalte As Integer = CInt(x * proMm)
+        Return Enumerable.Range(CInt(y * proMm) - 2, 5).Any(Function(i) seite.GetPixel(spalte, i).A > 128 AndAlso seite.GetPixel(spalte, i).GetBrightness() < 0.5)
     End Function
 
     ''' <summary>
