@@ -1,7 +1,3 @@
-Imports Timer = System.Windows.Forms.Timer
-Imports System.Threading
-Imports System.Drawing.Printing
-Imports System.Drawing.Imaging
 Imports System.IO
 
 Partial Public Class FormMain

@@ -1,6 +1,3 @@
-Imports System.Threading
-Imports SysInfo.SysSettings
-
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 

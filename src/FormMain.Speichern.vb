@@ -1,7 +1,4 @@
 Imports System.IO
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Printing
-Imports System.Drawing
 
 
 Partial Public Class FormMain

@@ -2,7 +2,6 @@
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-	' Declaración de variables
 	Private x_merken As Single
 	''' <summary>
 	''' The Single fields start at 0 until code assigns them.
@@ -95,5 +94,4 @@ Partial Public Class FormMain
         End Select
     End Sub
 
-    'MenuStrip
 End Class
