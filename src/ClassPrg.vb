@@ -34,48 +34,48 @@ Public Class ClassPrg
     Public bildMuster As System.Drawing.Image
     Public bildHintergrund As System.Drawing.Image
 
-    Private i1, i2 As Single
-    Private s1 As String
-    Private bool1, bool2, bool3, bool4 As Boolean
+    Private _mmX, _mmY As Single
+    Private _PfadMuster As String
+    Private _drucken, _vorschau, bool3, _Label As Boolean
 
     Public Property mmX() As Single
         Get
-            Return i1
+            Return _mmX
         End Get
         Set(ByVal Value As Single)
-            i1 = Value
+            _mmX = Value
         End Set
     End Property
     Public Property mmY() As Single
         Get
-            Return i2
+            Return _mmY
         End Get
         Set(ByVal Value As Single)
-            i2 = Value
+            _mmY = Value
         End Set
     End Property
     Public Property PfadMuster() As String
         Get
-            Return s1
+            Return _PfadMuster
         End Get
         Set(ByVal Value As String)
-            s1 = Value
+            _PfadMuster = Value
         End Set
     End Property
     Public Property drucken() As Boolean
         Get
-            Return bool1
+            Return _drucken
         End Get
         Set(ByVal Value As Boolean)
-            bool1 = Value
+            _drucken = Value
         End Set
     End Property
     Public Property vorschau() As Boolean
         Get
-            Return bool2
+            Return _vorschau
         End Get
         Set(ByVal Value As Boolean)
-            bool2 = Value
+            _vorschau = Value
         End Set
     End Property
     Public Property vollversion() As Boolean
@@ -88,10 +88,10 @@ Public Class ClassPrg
     End Property
     Public Property Label() As Boolean
         Get
-            Return bool4
+            Return _Label
         End Get
         Set(ByVal Value As Boolean)
-            bool4 = Value
+            _Label = Value
         End Set
     End Property
 
@@ -178,12 +178,12 @@ Public Class ClassPrg
         Dim SkalierungF As Single = rec.Width / Muster.Width
         If SkalierungF < rec.Height / Muster.Height Then SkalierungF = rec.Width / rec.Height
 
-        Dim myBrush As Object
+        Dim myBrush As Brush
         Dim bmp As Bitmap = bildZentriertAnpassen(Muster, rec)
 
-        Dim tb As Object = New System.Drawing.TextureBrush(bmp, New System.Drawing.Rectangle(0, 0, bmp.Width, bmp.Height), att)
+        Dim tb As New System.Drawing.TextureBrush(bmp, New System.Drawing.Rectangle(0, 0, bmp.Width, bmp.Height), att)
         m2.Scale(rec.Width / bmp.Width, rec.Height / bmp.Height)
-        tb.transform = m2
+        tb.Transform = m2
         myBrush = tb
 
         Dim sb As New System.Drawing.SolidBrush(My.Settings.MusterFarbe)
@@ -1382,7 +1382,6 @@ Public Class ClassPrg
 
             Else
                 Dim recText2 As RectangleF
-                recText2.Width = recText.Height
                 recText2.Width = recText.Height
                 h1 = gr1.MeasureString(title, ft, recText2.Size, stf).Height
                 h1 = h1 + gr1.MeasureString("F", ft, recText2.Size, stf).Height / 4 'Font-Zwischenraum

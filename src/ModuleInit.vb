@@ -55,31 +55,31 @@ Module ModuleInit
                 prg.PfadMuster = Path.Combine(My.Application.Info.DirectoryPath, "Muster") & Path.DirectorySeparatorChar
             End If
 
-            Dim Muster = prg.PfadMuster & "SF_MusterKlein"
+            Dim pfadKlein = prg.PfadMuster & "SF_MusterKlein"
 
-            Dim i2 As Integer
+            Dim nummer As Integer
             Dim dateiname As String
             ' Loads SF_MusterKlein0001.jpg, 0002 and so on, and stops at the first missing number,
-            ' so a gap ends the scan. With files 0001 to 0005, i2 ends at 6 and the highest filled
+            ' so a gap ends the scan. With files 0001 to 0005, nummer ends at 6 and the highest filled
             ' index is 5.
             Do
-                i2 += 1
-                ' "0000" pads to four digits, e.g. i2 = 3 gives "SF_MusterKlein0003.jpg".
-                dateiname = Muster & i2.ToString("0000") & ".jpg"
+                nummer += 1
+                ' "0000" pads to four digits, e.g. nummer = 3 gives "SF_MusterKlein0003.jpg".
+                dateiname = pfadKlein & nummer.ToString("0000") & ".jpg"
 
                 If Not File.Exists(dateiname) Then
                     Exit Do
                 Else
                     ' Index 0 is never filled from a file; the array grows by one per file found.
-                    ReDim Preserve prg.Muster(i2)
+                    ReDim Preserve prg.Muster(nummer)
                     ' A Bitmap built from a file keeps that file open for as long as the Bitmap
                     ' exists.
-                    prg.Muster(i2) = New Bitmap(dateiname)
+                    prg.Muster(nummer) = New Bitmap(dateiname)
                 End If
             Loop
-            ' i2 is one more than the number of files loaded, so with MusterMax = 6 the link is
+            ' nummer is one more than the number of files loaded, so with MusterMax = 6 the link is
             ' hidden once 5 files exist.
-            If i2 >= My.Settings.MusterMax Then
+            If nummer >= My.Settings.MusterMax Then
                 FormMain.LinkLabelMusterladen.Visible = False
             End If
 
@@ -87,9 +87,9 @@ Module ModuleInit
             prg.Muster(0) = New Bitmap(94, 94)
 
             Graphics.FromImage(prg.Muster(0)).Clear(Color.White)
-            ' i2 > 12 means at least 12 files were loaded, so Muster(12) exists. Otherwise
+            ' nummer > 12 means at least 12 files were loaded, so Muster(12) exists. Otherwise
             ' Muster(1) is used, which needs at least one file.
-            If i2 > 12 Then
+            If nummer > 12 Then
                 prg.MusterKlein = prg.Muster(12).Clone
             Else
                 prg.MusterKlein = prg.Muster(1).Clone
