@@ -239,7 +239,6 @@ Partial Public Class FormMain
         Catch ex As Exception
         End Try
         Try
-            pfad = prg.PfadMuster & "SF_MusterKlein"
             For j = 1 To My.Settings.MusterMax
                 pfad = prg.PfadMuster & "SF_MusterKlein" & j.ToString("0000") & ".jpg"
                 pfad2 = prg.PfadMuster & "SF_Muster" & j.ToString("0000") & ".jpg"
@@ -422,7 +421,6 @@ Partial Public Class FormMain
                 My.Settings.Font = FormSchrift.fnt
                 My.Settings.FontSchatten = FormSchrift.CheckBoxSchatten.Checked
                 My.Settings.FontFarbverlauf = FormSchrift.CheckBoxFarbverlauf.Checked
-                My.Settings.FontSchatten = FormSchrift.CheckBoxSchatten.Checked
                 My.Settings.FontFarbe = FormSchrift.PictureBoxFarbe.BackColor
                 My.Settings.FontFarbverlaufFarbe = FormSchrift.PictureBoxFarbverlauf.BackColor
                 My.Settings.FontSchattenFarbe = FormSchrift.PictureBoxSchatten.BackColor

@@ -7,21 +7,21 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub LadenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LadenToolStripMenuItem.Click
 
-        Dim FenamenOeffnen As New OpenFileDialog
+        Dim DateiÖffnen As New OpenFileDialog
 
-        With FenamenOeffnen
+        With DateiÖffnen
             .Filter = "SYDENOR-Ordnerlabel Datendatei *.SFOrdner|*.SFOrdner"
             If System.IO.Directory.Exists(My.Settings.Verzeichnis) Then
                 .InitialDirectory = My.Settings.Verzeichnis
             End If
         End With
 
-        If FenamenOeffnen.ShowDialog = Windows.Forms.DialogResult.OK Then
+        If DateiÖffnen.ShowDialog = Windows.Forms.DialogResult.OK Then
 
             Try
 
                 ' This is kept even when reading fails further down.
-                FileName = FenamenOeffnen.FileName
+                FileName = DateiÖffnen.FileName
 
                 ' These images and free texts appear in the file only when its version is 4 or
                 ' higher. Clearing them first keeps an older file from inheriting them from the
@@ -33,11 +33,9 @@ Partial Public Class FormMain
                 My.Settings.FreierText2 = ""
                 My.Settings.FreierText3 = ""
 
-                Using DateiStream As New System.IO.FileStream(FenamenOeffnen.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+                Using DateiStream As New System.IO.FileStream(DateiÖffnen.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 Dim r As New System.IO.BinaryReader(DateiStream)
 
-                Dim zz As Integer
-                Dim rr As Single
                 Dim Name As String = ""
                 Dim Größe As Single
                 Dim Bold As Boolean = False
@@ -145,10 +143,9 @@ Partial Public Class FormMain
                 End If
                 My.Settings.FontRegisterKlein = New Font(Name, Größe, Stil)
 
-                zz = r.ReadInt32
                 ' The Int32 holds the packed ARGB value. For example, -16777216 (&HFF000000) is
                 ' opaque black.
-                My.Settings.Hintergrundfarbe = Color.FromArgb(zz)
+                My.Settings.Hintergrundfarbe = Color.FromArgb(r.ReadInt32)
                 My.Settings.Höhe = r.ReadSingle
                 My.Settings.MusterBild = r.ReadInt32
 
@@ -167,15 +164,11 @@ Partial Public Class FormMain
                 My.Settings.SeiteRandLinks = r.ReadSingle
                 My.Settings.SeiteRandOben = r.ReadSingle
                 My.Settings.Textausrichtung = r.ReadInt32
-                zz = r.ReadInt32
-                My.Settings.Textfarbe = Color.FromArgb(zz)
+                My.Settings.Textfarbe = Color.FromArgb(r.ReadInt32)
 
-                zz = r.ReadInt32
-                My.Settings.Textfarbe2 = Color.FromArgb(zz)
-                zz = r.ReadInt32
-                My.Settings.FarbeRegisterTitel = Color.FromArgb(zz)
-                zz = r.ReadInt32
-                My.Settings.FarbeRegisterKlein = Color.FromArgb(zz)
+                My.Settings.Textfarbe2 = Color.FromArgb(r.ReadInt32)
+                My.Settings.FarbeRegisterTitel = Color.FromArgb(r.ReadInt32)
+                My.Settings.FarbeRegisterKlein = Color.FromArgb(r.ReadInt32)
 
                 My.Settings.Textrand = r.ReadSingle
                 My.Settings.ÜberdruckX = r.ReadSingle
@@ -199,11 +192,10 @@ Partial Public Class FormMain
                 ' older than version 4.
                 Dim DateiVersion As Single = Val(r.ReadString)
 
-                Dim a As String
                 ' These 47 strings are read and discarded. The count must stay the same so the
                 ' following fields line up.
                 For i As Integer = 1 To 47
-                    a = r.ReadString
+                    r.ReadString()
                 Next
 
 
@@ -213,23 +205,20 @@ Partial Public Class FormMain
                 My.Settings.HintergrundFarbüberlaufRichtung = r.ReadSingle
                 ' These colour values are stored as Single in the file. Reading them with
                 ' ReadInt32 would interpret the same 4 bytes as a different number.
-                zz = r.ReadSingle
-                My.Settings.HintergrundFarbüberlauf = Color.FromArgb(zz)
+                My.Settings.HintergrundFarbüberlauf = Color.FromArgb(r.ReadSingle)
 
                 My.Settings.Musterart = r.ReadSingle
                 My.Settings.MusterFarbüberlaufrichtung = r.ReadSingle
 
-                zz = r.ReadSingle
-                My.Settings.MusterFarbe = Color.FromArgb(zz)
-                zz = r.ReadSingle
-                My.Settings.MusterFarbüberlauf = Color.FromArgb(zz)
+                My.Settings.MusterFarbe = Color.FromArgb(r.ReadSingle)
+                My.Settings.MusterFarbüberlauf = Color.FromArgb(r.ReadSingle)
 
                 ' 42 Singles and then 50 Booleans are skipped. Both counts are part of the layout.
                 For i As Integer = 1 To 42
-                    rr = r.ReadSingle
+                    r.ReadSingle()
                 Next
                 For i As Integer = 1 To 50
-                    Bold = r.ReadBoolean
+                    r.ReadBoolean()
                 Next
 
                 ' Everything in this block exists only from file version 4 on. Older files end
@@ -237,18 +226,12 @@ Partial Public Class FormMain
                 If DateiVersion >= 4 Then
 
                     My.Settings.Gedreht = r.ReadBoolean
-                    zz = r.ReadInt32
-                    My.Settings.FontFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontKleinFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontFarbverlaufFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontKleinFarbverlaufFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontSchattenFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontKleinSchattenFarbe = Color.FromArgb(zz)
+                    My.Settings.FontFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontKleinFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontFarbverlaufFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontKleinFarbverlaufFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontSchattenFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontKleinSchattenFarbe = Color.FromArgb(r.ReadInt32)
                     My.Settings.FontFarbverlaufRichtung = r.ReadInt32
                     My.Settings.FontKleinFarbverlaufRichtung = r.ReadInt32
                     My.Settings.FontSchattenRichtung = r.ReadInt32
@@ -270,8 +253,7 @@ Partial Public Class FormMain
                     My.Settings.FreierText1 = r.ReadString
                     My.Settings.FontFrei1PositionX = r.ReadSingle
                     My.Settings.FontFrei1PositionY = r.ReadSingle
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei1Farbe = Color.FromArgb(zz)
+                    My.Settings.FontFrei1Farbe = Color.FromArgb(r.ReadInt32)
 
                     Stil = FontStyle.Regular
                     Name = r.ReadString
@@ -295,10 +277,8 @@ Partial Public Class FormMain
                     My.Settings.FontFrei1 = New Font(Name, Größe, Stil)
 
 
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei1FarbverlaufFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei1SchattenFarbe = Color.FromArgb(zz)
+                    My.Settings.FontFrei1FarbverlaufFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontFrei1SchattenFarbe = Color.FromArgb(r.ReadInt32)
                     My.Settings.FontFrei1FarbverlaufRichtung = r.ReadInt32
                     My.Settings.FontFrei1SchattenRichtung = r.ReadInt32
                     My.Settings.FontFrei1SchattenStärke = r.ReadSingle
@@ -310,8 +290,7 @@ Partial Public Class FormMain
                     My.Settings.FontFrei2PositionY = r.ReadSingle
 
 
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei2Farbe = Color.FromArgb(zz)
+                    My.Settings.FontFrei2Farbe = Color.FromArgb(r.ReadInt32)
 
                     Stil = FontStyle.Regular
                     Name = r.ReadString
@@ -334,10 +313,8 @@ Partial Public Class FormMain
                     End If
                     My.Settings.FontFrei2 = New Font(Name, Größe, Stil)
 
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei2FarbverlaufFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei2SchattenFarbe = Color.FromArgb(zz)
+                    My.Settings.FontFrei2FarbverlaufFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontFrei2SchattenFarbe = Color.FromArgb(r.ReadInt32)
                     My.Settings.FontFrei2FarbverlaufRichtung = r.ReadInt32
                     My.Settings.FontFrei2SchattenRichtung = r.ReadInt32
                     My.Settings.FontFrei2SchattenStärke = r.ReadSingle
@@ -347,8 +324,7 @@ Partial Public Class FormMain
                     My.Settings.FontFrei3PositionX = r.ReadSingle
                     My.Settings.FontFrei3PositionY = r.ReadSingle
 
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei3Farbe = Color.FromArgb(zz)
+                    My.Settings.FontFrei3Farbe = Color.FromArgb(r.ReadInt32)
 
 
                     Stil = FontStyle.Regular
@@ -373,10 +349,8 @@ Partial Public Class FormMain
                     My.Settings.FontFrei3 = New Font(Name, Größe, Stil)
 
 
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei3FarbverlaufFarbe = Color.FromArgb(zz)
-                    zz = r.ReadInt32
-                    My.Settings.FontFrei3SchattenFarbe = Color.FromArgb(zz)
+                    My.Settings.FontFrei3FarbverlaufFarbe = Color.FromArgb(r.ReadInt32)
+                    My.Settings.FontFrei3SchattenFarbe = Color.FromArgb(r.ReadInt32)
                     My.Settings.FontFrei3FarbverlaufRichtung = r.ReadInt32
                     My.Settings.FontFrei3SchattenRichtung = r.ReadInt32
                     My.Settings.FontFrei3SchattenStärke = r.ReadSingle
