@@ -132,7 +132,6 @@ Public Class ClassPrg
     Function bildZentriertAnpassen(ByVal image As System.Drawing.Bitmap, ByVal rec As RectangleF) As System.Drawing.Bitmap
         Dim bildIST As Single = image.Width / image.Height
         Dim spalteSOLL As Single = rec.Width / rec.Height
-        Dim breiteSOLL As Single = rec.Width / bildIST
         Dim newbmp As Bitmap
 
         'Bild muss horizontal oder vertikal beschnitten werden!
@@ -171,12 +170,6 @@ Public Class ClassPrg
         Dim pfad As GraphicsPath
         Dim m As New Matrix
         Dim m2 As New Matrix
-
-        Dim bildIST As Single = Muster.Width / Muster.Height
-        Dim spalteSOLL As Single = rec.Width / bildIST
-
-        Dim SkalierungF As Single = rec.Width / Muster.Width
-        If SkalierungF < rec.Height / Muster.Height Then SkalierungF = rec.Width / rec.Height
 
         Dim myBrush As Brush
         Dim bmp As Bitmap = bildZentriertAnpassen(Muster, rec)

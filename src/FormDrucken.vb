@@ -130,9 +130,6 @@ Public Class FormDrucken
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        ' PaperSize is in hundredths of an inch; multiplying by 0.254 gives millimetres, e.g. 1169
-        ' becomes 296.9 mm.
-        Dim AblageW As Single = e.PageSettings.PaperSize.Height * 0.254 - My.Settings.SeiteRandLinks
         Dim Schnittmarke As Pen
         ' The label number is reset only at the start of a job. druckanzahl is zeroed by the
         ' buttons and after the last page.
