@@ -11,27 +11,27 @@ Partial Public Class FormMain
     ''' earlier files misread from that point on.
     ''' </summary>
     Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
-        Dim OD As New SaveFileDialog
+        Dim DateiSpeichern As New SaveFileDialog
 
-        OD.Filter = "SYDENOR-Ordnerlabel Datendatei *.SFOrdner|*.SFOrdner"
+        DateiSpeichern.Filter = "SYDENOR-Ordnerlabel Datendatei *.SFOrdner|*.SFOrdner"
         ' The saved folder is only a fallback. If the current file still exists, its folder and
         ' name replace it below.
         If Directory.Exists(My.Settings.Verzeichnis) Then
-            OD.InitialDirectory = My.Settings.Verzeichnis
+            DateiSpeichern.InitialDirectory = My.Settings.Verzeichnis
         End If
         If File.Exists(Me.FileName) Then
-            OD.InitialDirectory = Path.GetDirectoryName(Me.FileName)
-            OD.FileName = Path.GetFileName(Me.FileName)
+            DateiSpeichern.InitialDirectory = Path.GetDirectoryName(Me.FileName)
+            DateiSpeichern.FileName = Path.GetFileName(Me.FileName)
         End If
 
-        If OD.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If DateiSpeichern.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The folder is remembered as soon as the dialog is confirmed, even if writing then
             ' fails.
-            My.Settings.Verzeichnis = Path.GetDirectoryName(OD.FileName)
+            My.Settings.Verzeichnis = Path.GetDirectoryName(DateiSpeichern.FileName)
             Try
 
                 ' Create empties an existing file before writing.
-                Using fs As New FileStream(OD.FileName, FileMode.Create, FileAccess.Write)
+                Using fs As New FileStream(DateiSpeichern.FileName, FileMode.Create, FileAccess.Write)
                 Dim sw As New IO.BinaryWriter(fs)
 
                 ' BinaryWriter picks each value's width from its .NET type. Strings get a length
