@@ -1154,7 +1154,6 @@ Public Class ClassPrg
         Dim subtitle As String = ""
         Dim sb1, sb2, sb3 As Brush
         Dim myMode As LinearGradientMode
-        myMode = Nothing
         Dim stfb As New StringFormat
 
 
@@ -1623,7 +1622,6 @@ Public Class ClassPrg
                 gr.TranslateTransform(210, recText.Y + recText.Height)
                 gr.RotateTransform(-90)
                 Dim recTextF As RectangleF
-                recTextF = Nothing
                 recTextF.X = 1
                 recTextF.Y = 1
                 recTextF.Width = 14.6
@@ -1650,7 +1648,6 @@ Public Class ClassPrg
 
     Sub addPath(ByVal pfad As System.Drawing.Drawing2D.GraphicsPath)
         ReDim Preserve pfade(pfade.GetUpperBound(0) + 1)
-        pfade(pfade.GetUpperBound(0)) = New System.Drawing.Drawing2D.GraphicsPath
         pfade(pfade.GetUpperBound(0)) = pfad.Clone
     End Sub
 
